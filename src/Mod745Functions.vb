@@ -214,6 +214,36 @@ Module Mod745Functions
     End Sub
 
     ''' <summary>
+    ''' The cmdIndex values of Read745Values, by what each reads.
+    ''' </summary>
+    Public Enum CmdValue
+        _Risetime = 1
+        _Trig = 2
+        _A = 3
+        _W = 4
+        _frequency = 5
+        _Delay = 6
+        _period = 7
+        _gate = 8
+        _Prescaler = 9
+        _burstPeriod = 10
+        _break = 11
+        _THRsh = 12
+        _PLTY = 13
+        _ExtRefFreq = 14
+        _INHBT = 16
+        _RefClock = 17
+        _bt = 18
+        _ClockSource = 19
+        _TrigStatus = 20
+        _PLL = 21
+        _OSC = 22
+        _Cip = 23
+        _cNM = 24
+        _cGW = 25
+    End Enum
+
+    ''' <summary>
     ''' cmdIndex picks the query. A Channel below 0 sends the query with no channel number, for
     ''' global settings. On failure this returns "" and sets DataFault, which is not cleared here.
     ''' </summary>

@@ -7,45 +7,6 @@ Imports MSWinsockLib.ProtocolConstants
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents intBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents int2Label As System.Windows.Forms.Label
-    Friend WithEvents Label31 As System.Windows.Forms.Label
-    Friend WithEvents intBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents int1Label As System.Windows.Forms.Label
-    Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents triggerSettings As System.Windows.Forms.GroupBox
-    Friend WithEvents prescalerBox As System.Windows.Forms.TextBox
-    Friend WithEvents thresholdBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents manualTrigger As System.Windows.Forms.Button
-    Friend WithEvents Label35 As System.Windows.Forms.Label
-    Friend WithEvents Label34 As System.Windows.Forms.Label
-    Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents burstSetting As System.Windows.Forms.GroupBox
-    Friend WithEvents Label41 As System.Windows.Forms.Label
-    Friend WithEvents burstPulsesBox As System.Windows.Forms.TextBox
-    Friend WithEvents burstPeriodBox As System.Windows.Forms.TextBox
-    Friend WithEvents Label40 As System.Windows.Forms.Label
-    Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents burstTrigBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Label38 As System.Windows.Forms.Label
-    Friend WithEvents gateSetting As System.Windows.Forms.GroupBox
-    Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents gateModeBox As System.Windows.Forms.ComboBox
-    Friend WithEvents triggerHelpBox As System.Windows.Forms.TextBox
-    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
-    Friend WithEvents NetworkToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents clockRef As Label
-    Friend WithEvents Label27 As Label
-    Friend WithEvents polarityBox As ComboBox
-    Friend WithEvents DUTWinsock1 As AxMSWinsockLib.AxWinsock
-    Friend WithEvents autoRefresh As CheckBox
-    Friend WithEvents Timer2 As System.Windows.Forms.Timer
-    Friend WithEvents AboutToolStripMenuItem1 As ToolStripMenuItem
-    Friend WithEvents loadingNote As Label
-    Friend WithEvents dummyCombo As ComboBox
-
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         endTime = endTime + 1
     End Sub
@@ -197,7 +158,7 @@ Partial Public Class mainForm
 
             .RemoteHost = IPaddress 'open gateway to remote host
 
-            .RemotePort = SOLBENIADefaultPort 'respective port number of device
+            .RemotePort = GFTDefaultPort 'respective port number of device
 
             .SendData("*IDN?") 'default IEEE 488.2 command that will request the Device's info
 

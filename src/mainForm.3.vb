@@ -23,7 +23,7 @@ Partial Public Class mainForm
                 ' Timer1 runs only while the blocking network connect is in progress.
                 Timer1.Start()
                 'the IP address is filtered from the device information string.
-                DUTconnectionState = connectIP(DUTWinsock1, Mid(deviceList.Text, InStr(deviceList.Text, "     ") + 6, Len(deviceList.Text)), SOLBENIADefaultPort)
+                DUTconnectionState = connectIP(DUTWinsock1, Mid(deviceList.Text, InStr(deviceList.Text, "     ") + 6, Len(deviceList.Text)), GFTDefaultPort)
                 Timer1.Stop()
             End If
         End If
