@@ -1,0 +1,96 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's own forms the way its start does, on one thread of their own, against an
+''' instrument stand-in on the loopback.
+''' </summary>
+Friend Module Harness
+
+    ''' <summary>
+    ''' Runs body on a new STA thread, where the default form instances are made and used.
+    ''' </summary>
+    Sub OnFormThread(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New TargetInvocationException(failure)
+    End Sub
+
+    ''' <summary>
+    ''' Points the program at a loopback port that nothing listens on yet.
+    ''' </summary>
+    Sub UseFreePort()
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        GFTDefaultPort = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+    End Sub
+
+    Function StartInstrument(Optional ByVal identity As String = "MODEL 745 V2.6 SN 74501/ 0xFF") As Instrument
+        UseFreePort()
+        Dim unit As New Instrument(GFTDefaultPort, identity)
+        unit.Start()
+        Return unit
+    End Function
+
+    ''' <summary>
+    ''' Shows the startup form's default instance; its Load runs the device search. The module's
+    ''' flags start as they do when the program starts.
+    ''' </summary>
+    Function OpenMainForm() As mainForm
+        swLoaded = False
+        DUTconnectionState = False
+        Dim form As mainForm = My.MyProject.Forms.mainForm
+        form.Show()
+        Return form
+    End Function
+
+    Function OpenAndConnect(Optional ByVal identity As String = "MODEL 745 V2.6 SN 74501/ 0xFF") As Instrument
+        Dim unit As Instrument = StartInstrument(identity)
+        Dim form As mainForm = OpenMainForm()
+        form.connectBttn.PerformClick()
+        Return unit
+    End Function
+
+    ''' <summary>
+    ''' A key typed into a control, through its KeyPress event.
+    ''' </summary>
+    Sub Press(ByVal box As Control, ByVal key As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New KeyPressEventArgs(key)})
+    End Sub
+
+    Sub Type(ByVal box As Control, ByVal text As String)
+        box.Text = text
+        Press(box, ChrW(13))
+    End Sub
+
+    Sub Click(ByVal target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs action once the modal dialog that the next step opens is up.
+    ''' </summary>
+    Sub WhenDialogShows(ByVal action As Action)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   timer.Stop()
+                                   action()
+                               End Sub
+        timer.Start()
+    End Sub
+
+End Module
