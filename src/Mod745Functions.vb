@@ -397,7 +397,7 @@ Module Mod745Functions
                     If strtemp >= 0 And strtemp <= 2000000000000000 Then isValid = True
                 Else
                     strtemp = Mid(ExtractValues(Parameter, True), 1, 2)
-                    If Mid(strtemp, 1, 1) = "T" And IsNumeric(Mid(strtemp, 2, 1)) Then isValid = False
+                    If Mid(strtemp, 1, 1) = "T" And IsNumeric(Mid(strtemp, 2, 1)) Then isValid = True
                 End If
             Case "ABSDELAY? T"
                 Dim tempvalues As String = Parameter

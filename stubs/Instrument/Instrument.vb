@@ -108,7 +108,12 @@ Public Class Instrument
     Private Sub ServeClient(ByVal client As TcpClient)
         Using stream As NetworkStream = client.GetStream(), reader As New StreamReader(stream, Encoding.ASCII)
             Do
-                Dim line As String = reader.ReadLine()
+                Dim line As String
+                Try
+                    line = reader.ReadLine()
+                Catch ex As IOException
+                    line = Nothing
+                End Try
                 If line Is Nothing Then Exit Do
                 SyncLock Settings
                     Received.Add(line)

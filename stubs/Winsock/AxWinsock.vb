@@ -147,6 +147,11 @@ Namespace AxMSWinsockLib
             Loop
         End Sub
 
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then Close()
+            MyBase.Dispose(disposing)
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 

@@ -12,7 +12,8 @@ Imports System.Threading
 Friend Module Harness
 
     ''' <summary>
-    ''' Runs body on a new STA thread, where the default form instances are made and used.
+    ''' Runs body on a new STA thread, where the default form instances are made and used, then
+    ''' closes the forms it opened.
     ''' </summary>
     Sub OnFormThread(ByVal body As Action)
         Dim failure As Exception = Nothing
@@ -21,6 +22,10 @@ Friend Module Harness
                                     body()
                                 Catch ex As Exception
                                     failure = ex
+                                Finally
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                        If Not open.InvokeRequired Then open.Dispose()
+                                    Next
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
@@ -53,16 +58,19 @@ Friend Module Harness
     Function OpenMainForm() As mainForm
         swLoaded = False
         DUTconnectionState = False
+        DataFault = False
         Dim form As mainForm = My.MyProject.Forms.mainForm
         form.Show()
         Return form
     End Function
 
-    Function OpenAndConnect(Optional ByVal identity As String = "MODEL 745 V2.6 SN 74501/ 0xFF") As Instrument
-        Dim unit As Instrument = StartInstrument(identity)
+    ''' <summary>
+    ''' Opens the main window and connects to the stand-in it found.
+    ''' </summary>
+    Function OpenAndConnect() As mainForm
         Dim form As mainForm = OpenMainForm()
         form.connectBttn.PerformClick()
-        Return unit
+        Return form
     End Function
 
     ''' <summary>
@@ -82,9 +90,10 @@ Friend Module Harness
     End Sub
 
     ''' <summary>
-    ''' Runs action once the modal dialog that the next step opens is up.
+    ''' Runs action on this thread 300 ms on, while the next step pumps messages: inside a modal
+    ''' dialog or a search that the step opens.
     ''' </summary>
-    Sub WhenDialogShows(ByVal action As Action)
+    Sub Soon(ByVal action As Action)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 300}
         AddHandler timer.Tick, Sub()
                                    timer.Stop()

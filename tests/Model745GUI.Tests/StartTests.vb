@@ -8,7 +8,6 @@ Public Class StartTests
                          Assert.True(form.Visible)
                          Assert.Equal("No Device Connected", form.Text)
                          Assert.Equal(0, form.deviceList.Items.Count)
-                         form.Close()
                      End Sub)
     End Sub
 
@@ -18,14 +17,13 @@ Public Class StartTests
                          UseFreePort()
                          Dim form As mainForm = OpenMainForm()
                          Dim shown As String = ""
-                         WhenDialogShows(Sub()
+                         Soon(Sub()
                                              Dim about As AboutBox = My.MyProject.Forms.AboutBox
                                              shown = about.titleLabel.Text & " " & about.versionLabel.Text
                                              about.okBttn.PerformClick()
                                          End Sub)
                          form.AboutToolStripMenuItem1.PerformClick()
                          Assert.Equal("Model 745 GUI Version 1.0.0.0", shown)
-                         form.Close()
                      End Sub)
     End Sub
 
