@@ -350,9 +350,9 @@ Module Mod745Functions
         Dim strtemp As String = ""
         Dim isValid As Boolean = False
 
-        ' A non-numeric reply makes the range comparison throw. Resume Next skips that If, isValid
-        ' stays False, and "FAULT" is returned.
-        On Error Resume Next
+        ' A non-numeric reply makes the range comparison throw. The handler skips to Invalid with
+        ' isValid still False, and "FAULT" is returned.
+        On Error GoTo Invalid
 
         Select Case Mode
             Case "BTRIG?"
@@ -473,6 +473,7 @@ Module Mod745Functions
                 isValid = False
         End Select
 
+Invalid:
         If isValid = True Then
             Valid745Response = strtemp
         Else : Valid745Response = "FAULT"

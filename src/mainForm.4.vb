@@ -167,7 +167,7 @@ Partial Public Class mainForm
 
             ' A reference change resends the delay currently in delayBox1, so the delay and its
             ' reference are committed together.
-            refBox1.Text = relativeDelayChange(1, refBox1.Text, delayBox1.Text)
+            delayBox1.Text = relativeDelayChange(1, refBox1.Text, delayBox1.Text)
 
         End If
 
@@ -179,7 +179,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox2.Text = relativeDelayChange(2, refBox2.Text, delayBox2.Text)
+            delayBox2.Text = relativeDelayChange(2, refBox2.Text, delayBox2.Text)
 
         End If
 
@@ -191,7 +191,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox3.Text = relativeDelayChange(3, refBox3.Text, delayBox3.Text)
+            delayBox3.Text = relativeDelayChange(3, refBox3.Text, delayBox3.Text)
 
         End If
     End Sub
@@ -202,7 +202,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox4.Text = relativeDelayChange(4, refBox4.Text, delayBox4.Text)
+            delayBox4.Text = relativeDelayChange(4, refBox4.Text, delayBox4.Text)
 
         End If
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox5.Text = relativeDelayChange(5, refBox5.Text, delayBox5.Text)
+            delayBox5.Text = relativeDelayChange(5, refBox5.Text, delayBox5.Text)
 
         End If
     End Sub
@@ -224,7 +224,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox6.Text = relativeDelayChange(6, refBox6.Text, delayBox6.Text)
+            delayBox6.Text = relativeDelayChange(6, refBox6.Text, delayBox6.Text)
 
         End If
     End Sub
@@ -235,7 +235,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox7.Text = relativeDelayChange(7, refBox7.Text, delayBox7.Text)
+            delayBox7.Text = relativeDelayChange(7, refBox7.Text, delayBox7.Text)
 
         End If
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class mainForm
 
         If swLoaded = True Then
 
-            refBox8.Text = relativeDelayChange(8, refBox8.Text, delayBox8.Text)
+            delayBox8.Text = relativeDelayChange(8, refBox8.Text, delayBox8.Text)
 
         End If
     End Sub

@@ -74,19 +74,38 @@ Friend Module Harness
     End Function
 
     ''' <summary>
-    ''' A key typed into a control, through its KeyPress event.
+    ''' Raises one of a control's events through its protected On... method, as a user's action
+    ''' would.
     ''' </summary>
-    Sub Press(ByVal box As Control, ByVal key As Char)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New KeyPressEventArgs(key)})
+    Sub Raise(ByVal target As Control, ByVal onEvent As String, Optional ByVal args As EventArgs = Nothing)
+        GetType(Control).GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {If(args, EventArgs.Empty)})
     End Sub
 
+    Sub Press(ByVal box As Control, ByVal key As Char)
+        Raise(box, "OnKeyPress", New KeyPressEventArgs(key))
+    End Sub
+
+    ''' <summary>
+    ''' Text entered into a box and committed with Enter.
+    ''' </summary>
     Sub Type(ByVal box As Control, ByVal text As String)
         box.Text = text
         Press(box, ChrW(13))
     End Sub
 
     Sub Click(ByVal target As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+        Raise(target, "OnClick")
+    End Sub
+
+    ''' <summary>
+    ''' Pumps messages, as the idle program does, until done holds or ten seconds have passed.
+    ''' </summary>
+    Sub PumpUntil(ByVal done As Func(Of Boolean))
+        Dim clock As Stopwatch = Stopwatch.StartNew()
+        Do Until done() OrElse clock.Elapsed.TotalSeconds > 10
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
     End Sub
 
     ''' <summary>
