@@ -129,7 +129,8 @@ Namespace AxMSWinsockLib
         End Sub
 
         Private Sub poll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles poll.Tick
-            If connecting IsNot Nothing AndAlso CtlState <> StateConstants.sckConnected Then Return
+            Dim state As StateConstants = CtlState
+            If state <> StateConstants.sckConnected AndAlso state <> StateConstants.sckOpen Then Return
             ' Each datagram, or each block a stream read gives, is one DataArrival.
             Do While sock IsNot Nothing AndAlso sock.Available > 0
                 Dim buffer(sock.Available - 1) As Byte

@@ -72,6 +72,20 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Sub ConnectThatNobodyAnswersLeavesTheWindowDisconnected()
+        OnFormThread(Sub()
+                         StartInstrument()
+                         Dim form As mainForm = OpenMainForm()
+                         UseFreePort()
+                         form.connectBttn.PerformClick()
+                         Assert.False(DUTconnectionState)
+                         Assert.Equal("&Connect", form.connectBttn.Text)
+                         Assert.Equal("No Device Connected", form.Text)
+                         Assert.False(form.pulseOutputs.Visible)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Sub DisconnectClosesThePortAndHidesTheSettings()
         OnFormThread(Sub()
                          StartInstrument()
