@@ -16,7 +16,7 @@ Module Program
 
     Sub Main(ByVal args As String())
         Dim port As Integer = If(args.Length > 0, CInt(args(0)), 4000)
-        Dim identity As String = If(args.Length > 1, args(1), "MODEL 745 V2.6 SN 74501/ 0xFF")
+        Dim identity As String = If(args.Length > 1, args(1), Instrument.DefaultIdentity)
         Dim unit As New Instrument(port, identity)
         unit.Start()
         Console.WriteLine("Model 745 stand-in on port " & port & ": " & identity)
@@ -26,6 +26,11 @@ Module Program
 End Module
 
 Public Class Instrument
+
+    ''' <summary>
+    ''' Firmware 2.6, 8 channels.
+    ''' </summary>
+    Public Const DefaultIdentity As String = "MODEL 745 V2.6 SN 74501/ 0xFF"
 
     Public ReadOnly Port As Integer
     Public ReadOnly Identity As String

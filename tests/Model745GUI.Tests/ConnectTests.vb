@@ -17,7 +17,7 @@ Public Class ConnectTests
                          UseFreePort()
                          Dim form As mainForm = OpenMainForm()
                          Assert.Equal(0, form.deviceList.Items.Count)
-                         Dim unit As New Instrument(GFTDefaultPort, "MODEL 745 V2.6 SN 74501/ 0xFF")
+                         Dim unit As New Instrument(GFTDefaultPort, Instrument.DefaultIdentity)
                          unit.Start()
                          Dim shownMeanwhile As String = ""
                          Soon(Sub() shownMeanwhile = If(form.dummyCombo.Visible, form.dummyCombo.Text, ""))

@@ -44,7 +44,7 @@ Friend Module Harness
         probe.Stop()
     End Sub
 
-    Function StartInstrument(Optional ByVal identity As String = "MODEL 745 V2.6 SN 74501/ 0xFF") As Instrument
+    Function StartInstrument(Optional ByVal identity As String = Instrument.DefaultIdentity) As Instrument
         UseFreePort()
         Dim unit As New Instrument(GFTDefaultPort, identity)
         unit.Start()
