@@ -404,8 +404,9 @@ Partial Public Class mainForm
             ' clock switch, not before it.
             CommTimeOut(5)
 
-            ' Source, PLL and oscillator state are read back from the instrument instead of being
+            ' The clock setting, source, PLL and oscillator state are read back from the instrument instead of being
             ' assumed from the selection.
+            extRefClock = Read745Values(14, -1)
             clockSource = Read745Values(19, -1)
             pllStatus = Read745Values(21, -1)
             oscStatus = Read745Values(22, -1)
@@ -470,6 +471,8 @@ Partial Public Class mainForm
     Private Sub NetworkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NetworkToolStripMenuItem.Click
 
         LANSetting.ShowDialog()
+        ' Mono leaves the owner disabled when a modal dialog hides instead of closing.
+        Me.Enabled = True
 
     End Sub
 

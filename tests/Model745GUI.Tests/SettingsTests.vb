@@ -152,6 +152,8 @@ Public Class SettingsTests
                          Assert.Equal("CLK10", unit.Settings("CLKEXT"))
                          Assert.Equal("EXTERNAL", form.clockRef.Text)
                          Assert.Equal(Color.Lime, form.lockIndicator.BackColor)
+                         form.allOFF.PerformClick()
+                         Assert.Equal("CLK10", unit.Settings("CLKEXT"))
                      End Sub)
     End Sub
 
@@ -206,6 +208,7 @@ Public Class SettingsTests
                          PumpUntil(Function() unit.Received.Contains("GW 127.0.0.1"))
                          Assert.Equal("127.0.0.1 255.0.0.0 127.0.0.1", shown)
                          Assert.Equal({"127.0.0.2", "255.0.0.0", "127.0.0.1"}, {unit.Settings("IP"), unit.Settings("NM"), unit.Settings("GW")})
+                         Assert.True(form.Enabled)
                      End Sub)
     End Sub
 
