@@ -404,8 +404,8 @@ Partial Public Class mainForm
             ' clock switch, not before it.
             CommTimeOut(5)
 
-            ' The clock setting, source, PLL and oscillator state are read back from the instrument instead of being
-            ' assumed from the selection.
+            ' The clock setting, source, PLL and oscillator state are read back from the instrument
+            ' instead of being assumed from the selection.
             extRefClock = Read745Values(14, -1)
             clockSource = Read745Values(19, -1)
             pllStatus = Read745Values(21, -1)
