@@ -312,13 +312,15 @@ Module Mod745Functions
         ' validated within the first ten.
         Do                                                                                  'Start loop that contains command for channel and write to GCI
             counter += 1
+            DUTRcvdData = ""
             If Channel < 0 Then
                 sendCommand(TempDUTData)
             Else
                 sendCommand(TempDUTData & Channel)
             End If
 
-            ' Without swLoaded there is no wait, so DUTRcvdData may still hold the previous reply.
+            ' DUTRcvdData is emptied before each send, so a reply that hasn't come within the wait
+            ' reads as empty, not as the previous reply. Without swLoaded there is no wait.
             If swLoaded = True Then CommTimeOut(1)                                          'Wait 1 seconds to give time for the GCI to take effect
 
             DUTData = UCase(Trim(DUTRcvdData))                                              'Update DUTData variable from the GCI
@@ -387,12 +389,12 @@ Module Mod745Functions
                 If FWVer < 2.6 Then
                     Dim tempvalues As String = Parameter
 
-                    ' Keeps stripping up to each comma until the rest is numeric or empty:
-                    ' "A,B,12" becomes "B,12", then "12".
+                    ' Keeps stripping up to each comma until the rest is numeric, empty or has no comma
+                    ' left: "A,B,12" becomes "B,12", then "12".
                     Do
                         strtemp = ExtractValues(tempvalues, True)
                         tempvalues = strtemp
-                    Loop Until IsNumeric(tempvalues) Or Len(tempvalues) <= 0
+                    Loop Until IsNumeric(tempvalues) Or Len(tempvalues) <= 0 Or InStr(tempvalues, ",") = 0
                     strtemp = tempvalues
                     If strtemp >= 0 And strtemp <= 2000000000000000 Then isValid = True
                 Else
@@ -405,7 +407,7 @@ Module Mod745Functions
                 Do
                     strtemp = ExtractValues(tempvalues, True)
                     tempvalues = strtemp
-                Loop Until IsNumeric(tempvalues) Or Len(tempvalues) <= 0
+                Loop Until IsNumeric(tempvalues) Or Len(tempvalues) <= 0 Or InStr(tempvalues, ",") = 0
                 strtemp = tempvalues
                 If strtemp >= 0 And strtemp <= 2000000000000000 Then isValid = True
             Case "PERIOD? PB"

@@ -100,7 +100,7 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
-    Sub AReplyThatNeverValidatesGivesNothingAndSetsDataFault()
+    Sub AReplyThatNeverValidatesOrNeverComesGivesNothingAndSetsDataFault()
         OnFormThread(Sub()
                          Dim unit As Instrument = StartInstrument()
                          Dim form As mainForm = OpenAndConnect()
@@ -109,6 +109,12 @@ Public Class ConnectTests
                          Assert.Equal("", Read745Values(CmdValue._A, 1))
                          Assert.True(DataFault)
                          Assert.Equal(Enumerable.Repeat("AMPL? T1", 11), unit.Received.Skip(before))
+                         ' Channel 3 answers, channel 2 doesn't: its value is not channel 3's.
+                         DataFault = False
+                         unit.Settings.Remove("AMPL T2")
+                         Assert.NotEqual("", Read745Values(CmdValue._A, 3))
+                         Assert.Equal("", Read745Values(CmdValue._A, 2))
+                         Assert.True(DataFault)
                      End Sub)
     End Sub
 

@@ -60,6 +60,16 @@ Public Class RulesTests
         Assert.Equal("FAULT", Valid745Response("DELAY? T", "DELAY T1,700"))
     End Sub
 
+    <Fact>
+    Sub DelayRepliesWithoutANumberAreRefusedAtOnce()
+        FWVer = 2.5
+        For Each mode As String In {"DELAY? T", "ABSDELAY? T"}
+            Dim reading As Task(Of String) = Task.Run(Function() Valid745Response(mode, "TRIG T1,IN1"))
+            Assert.True(reading.Wait(5000), mode)
+            Assert.Equal("FAULT", reading.Result)
+        Next
+    End Sub
+
     <Theory>
     <InlineData("TRIG T1,IN1", True, "IN1")>
     <InlineData("TPRESC 10", False, "10")>
@@ -80,16 +90,18 @@ Public Class RulesTests
     <Fact>
     Sub GateModeAndPolarityRepliesAreShownByName()
         OnFormThread(Sub()
-                         swLoaded = False
+                         Dim unit As Instrument = StartInstrument()
+                         Dim form As mainForm = OpenMainForm()
+                         Assert.True(connectIP(form.DUTWinsock1, "127.0.0.1", GFTDefaultPort))
                          Dim shown As New List(Of String)
-                         For Each reply As String In {"GGLOBAL ON", "GGLOBAL CH", "GGLOBAL OFF", "GGLOBAL XX"}
-                             DUTRcvdData = reply
+                         For Each reply As String In {"ON", "CH", "OFF", "XX"}
+                             unit.Settings("GGLOBAL") = reply
                              shown.Add(changeGateMode(""))
                          Next
-                         For Each reply As String In {"POLAR R_E", "POLAR F_E", "POLAR XX"}
-                             DUTRcvdData = reply
-                             shown.Add(changePolarity(""))
-                         Next
+                         shown.Add(changePolarity("RISING"))
+                         shown.Add(changePolarity("FALLING"))
+                         unit.Settings.Remove("POLAR")
+                         shown.Add(changePolarity("RISING"))
                          Assert.Equal({"GLOBAL", "CHANNEL", "OFF", "OFF", "RISING", "FALLING", "FALLING"}, shown)
                      End Sub)
     End Sub
