@@ -138,7 +138,7 @@ Partial Public Class mainForm
         searchActive = False
 
 
-        connectBttn.Enabled = True 'let's the unit connect to DUT again
+        connectBttn.Enabled = deviceList.Items.Count > 0 'let's the unit connect to DUT again if a device was found
 
     End Sub
 

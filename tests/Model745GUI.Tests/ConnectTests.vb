@@ -17,6 +17,7 @@ Public Class ConnectTests
                          UseFreePort()
                          Dim form As mainForm = OpenMainForm()
                          Assert.Equal(0, form.deviceList.Items.Count)
+                         Assert.False(form.connectBttn.Enabled)
                          Dim unit As New Instrument(GFTDefaultPort, Instrument.DefaultIdentity)
                          unit.Start()
                          Dim shownMeanwhile As String = ""
