@@ -498,7 +498,7 @@ Partial Class mainForm
         '
         Me.refBox8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.refBox8.FormattingEnabled = True
-        Me.refBox8.Items.AddRange(New Object() {"T0", "T1", "T2", "T3", "T5", "T6", "T7", "T8"})
+        Me.refBox8.Items.AddRange(New Object() {"T0", "T1", "T2", "T3", "T4", "T5", "T6", "T7"})
         Me.refBox8.Location = New System.Drawing.Point(159, 323)
         Me.refBox8.Name = "refBox8"
         Me.refBox8.Size = New System.Drawing.Size(48, 24)
@@ -509,7 +509,7 @@ Partial Class mainForm
         '
         Me.refBox7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.refBox7.FormattingEnabled = True
-        Me.refBox7.Items.AddRange(New Object() {"T0", "T1", "T2", "T4", "T5", "T6", "T7", "T8"})
+        Me.refBox7.Items.AddRange(New Object() {"T0", "T1", "T2", "T3", "T4", "T5", "T6", "T8"})
         Me.refBox7.Location = New System.Drawing.Point(159, 287)
         Me.refBox7.Name = "refBox7"
         Me.refBox7.Size = New System.Drawing.Size(48, 24)
@@ -520,7 +520,7 @@ Partial Class mainForm
         '
         Me.refBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.refBox6.FormattingEnabled = True
-        Me.refBox6.Items.AddRange(New Object() {"T0", "T1", "T3", "T4", "T5", "T6", "T7", "T8"})
+        Me.refBox6.Items.AddRange(New Object() {"T0", "T1", "T2", "T3", "T4", "T5", "T7", "T8"})
         Me.refBox6.Location = New System.Drawing.Point(159, 254)
         Me.refBox6.Name = "refBox6"
         Me.refBox6.Size = New System.Drawing.Size(48, 24)
@@ -531,7 +531,7 @@ Partial Class mainForm
         '
         Me.refBox5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.refBox5.FormattingEnabled = True
-        Me.refBox5.Items.AddRange(New Object() {"T0", "T2", "T3", "T4", "T5", "T6", "T7", "T8"})
+        Me.refBox5.Items.AddRange(New Object() {"T0", "T1", "T2", "T3", "T4", "T6", "T7", "T8"})
         Me.refBox5.Location = New System.Drawing.Point(159, 222)
         Me.refBox5.Name = "refBox5"
         Me.refBox5.Size = New System.Drawing.Size(48, 24)
