@@ -198,8 +198,8 @@ Module Mod745Functions
         endTime = 0
         Do
             Application.DoEvents()
-        Loop Until Device.CtlState = 7 Or endTime >= 10
-        If Device.CtlState = 7 Then
+        Loop Until Device.CtlState = MSWinsockLib.StateConstants.sckConnected Or endTime >= 10
+        If Device.CtlState = MSWinsockLib.StateConstants.sckConnected Then
             Return True
         Else
             Return False
@@ -256,55 +256,55 @@ Module Mod745Functions
 
         'Select case command index and assign the proper command to return the desired value from the 745
         Select Case cmdIndex
-            Case 1
+            Case CmdValue._Risetime
                 TempDUTData = "ABSDELAY? T"
-            Case 2
+            Case CmdValue._Trig
                 TempDUTData = "TRIG? T"
-            Case 3
+            Case CmdValue._A
                 TempDUTData = "AMPL? T"
-            Case 4
+            Case CmdValue._W
                 TempDUTData = "WIDTH? T"
-            Case 5
+            Case CmdValue._frequency
                 TempDUTData = "FREQ? F"
-            Case 6
+            Case CmdValue._Delay
                 TempDUTData = "DELAY? T"
-            Case 7
+            Case CmdValue._period
                 TempDUTData = "PERIOD? P"
-            Case 8
+            Case CmdValue._gate
                 TempDUTData = "GGLOBAL?"
-            Case 9
+            Case CmdValue._Prescaler
                 TempDUTData = "TPRESC?"
-            Case 10
+            Case CmdValue._burstPeriod
                 TempDUTData = "PERIOD? PB"
-            Case 11
+            Case CmdValue._break
                 TempDUTData = "BPULSE?"
-            Case 12
+            Case CmdValue._THRsh
                 TempDUTData = "STRIG?"
-            Case 13
+            Case CmdValue._PLTY
                 TempDUTData = "POLAR?"
-            Case 14
+            Case CmdValue._ExtRefFreq
                 TempDUTData = "CLKEXT?"
             Case 15
                 TempDUTData = "DELAY? T"
-            Case 16
+            Case CmdValue._INHBT
                 TempDUTData = "GCHAN? T"
-            Case 17
+            Case CmdValue._RefClock
                 TempDUTData = "__CKF_?"
-            Case 18
+            Case CmdValue._bt
                 TempDUTData = "BTRIG?"
-            Case 19
+            Case CmdValue._ClockSource
                 TempDUTData = "STAT? CLK"
-            Case 20
+            Case CmdValue._TrigStatus
                 TempDUTData = "STAT? TRIG"
-            Case 21
+            Case CmdValue._PLL
                 TempDUTData = "STAT? PLL"
-            Case 22
+            Case CmdValue._OSC
                 TempDUTData = "STAT? OSC"
-            Case 23
+            Case CmdValue._Cip
                 TempDUTData = "IP?"
-            Case 24
+            Case CmdValue._cNM
                 TempDUTData = "NM?"
-            Case 25
+            Case CmdValue._cGW
                 TempDUTData = "GW?"
         End Select
 
@@ -325,11 +325,11 @@ Module Mod745Functions
 
             DUTData = UCase(Trim(DUTRcvdData))                                              'Update DUTData variable from the GCI
             ReadValue = Valid745Response(TempDUTData, DUTData)                              'Run function to validate returned values
-            ' Index 15 sends the same query as index 6. It overrides validation with the first two
+            ' Index 15 sends the same query as _Delay. It overrides validation with the first two
             ' characters after the first comma.
             If cmdIndex = 15 Then ReadValue = Mid(ExtractValues(DUTData, True), 1, 2)
             ' A frequency read as 0 is shown as "<1".
-            If cmdIndex = 5 And ReadValue = "0" Then ReadValue = "<1"
+            If cmdIndex = CmdValue._frequency And ReadValue = "0" Then ReadValue = "<1"
         Loop Until ReadValue <> "FAULT" Or counter > 10                                     'End loop when returned byte is a value and not "FAULT" or counter is greater than 10
 
         If counter <= 10 Then                                                               'If counter never reaches 10 then...
@@ -538,7 +538,7 @@ Invalid:
             sendCommand("AMPL T" & channel & "," & newValue)
         End If
         CommTimeOut(5)
-        DUTAmpl(channel) = Read745Values(3, channel)
+        DUTAmpl(channel) = Read745Values(CmdValue._A, channel)
 
         Return DUTAmpl(channel)
     End Function
@@ -548,13 +548,13 @@ Invalid:
             sendCommand("WIDTH T" & channel & "," & newValue)
         End If
         CommTimeOut(5)
-        DUTWidth(channel) = Read745Values(4, channel)
+        DUTWidth(channel) = Read745Values(CmdValue._W, channel)
 
         Return DUTWidth(channel)
     End Function
 
     ''' <summary>
-    ''' Read-back uses ABSDELAY (index 1), not the relative DELAY query, so the stored value is the
+    ''' Read-back uses ABSDELAY (_Risetime), not the relative DELAY query, so the stored value is the
     ''' absolute delay.
     ''' </summary>
     Public Function relativeDelayChange(ByVal channel As Byte, ByVal sourceSync As String, ByVal newValue As String) As String
@@ -562,7 +562,7 @@ Invalid:
             sendCommand("DELAY T" & channel & "," & sourceSync & "," & newValue)
         End If
         CommTimeOut(5)
-        DUTdelay(channel) = Read745Values(1, channel)
+        DUTdelay(channel) = Read745Values(CmdValue._Risetime, channel)
         Return DUTdelay(channel)
     End Function
 
@@ -576,8 +576,8 @@ Invalid:
         CommTimeOut(5)
         ' Frequency and period are both read back whatever was set, keeping DUTFreq and DUTPeriod
         ' in step.
-        DUTFreq(channel) = Read745Values(5, channel)
-        DUTPeriod(channel) = Read745Values(7, channel)
+        DUTFreq(channel) = Read745Values(CmdValue._frequency, channel)
+        DUTPeriod(channel) = Read745Values(CmdValue._period, channel)
 
         If isFreq = True Then
             Return DUTFreq(channel)
@@ -590,7 +590,7 @@ Invalid:
             sendCommand("STRIG " & newValue)
         End If
         CommTimeOut(5)
-        extTrigThreshold = Read745Values(12, -1)
+        extTrigThreshold = Read745Values(CmdValue._THRsh, -1)
         Return extTrigThreshold
     End Function
 
@@ -600,7 +600,7 @@ Invalid:
             sendCommand("PERIOD PB, " & newValue)
         End If
         CommTimeOut(5)
-        burstPeriod = Read745Values(10, -1)
+        burstPeriod = Read745Values(CmdValue._burstPeriod, -1)
         Return burstPeriod
     End Function
 
@@ -609,7 +609,7 @@ Invalid:
             sendCommand("BPULSE " & newValue)
         End If
         CommTimeOut(5)
-        burstPulses = Read745Values(11, -1)
+        burstPulses = Read745Values(CmdValue._break, -1)
         Return burstPulses
     End Function
 
@@ -617,14 +617,14 @@ Invalid:
     Public Function changeTrigger(ByVal channel As Byte, ByVal newMode As String) As String
         sendCommand("TRIG T" & channel & "," & newMode)
         CommTimeOut(5)
-        DUTTrig(channel) = Read745Values(2, channel)
+        DUTTrig(channel) = Read745Values(CmdValue._Trig, channel)
         Return DUTTrig(channel)
     End Function
 
     Public Function bstTrigChange(ByVal newMode As String) As String
         sendCommand("BTRIG " & newMode)
         CommTimeOut(5)
-        burstTrigger = Read745Values(18, -1)
+        burstTrigger = Read745Values(CmdValue._bt, -1)
         Return burstTrigger
     End Function
 #End Region
@@ -632,7 +632,7 @@ Invalid:
     Public Function changeGateMode(ByVal newMode As String) As String
         sendCommand("GGLOBAL " & newMode)
         CommTimeOut(5)
-        gateMode = Read745Values(8, -1)
+        gateMode = Read745Values(CmdValue._gate, -1)
         ' Anything other than ON or CH shows as "OFF", including "" after a read fault.
         Select Case gateMode
             Case "ON"
@@ -649,7 +649,7 @@ Invalid:
             sendCommand("TPRESC " & newValue)
         End If
         CommTimeOut(5)
-        prescaler = Read745Values(9, -1)
+        prescaler = Read745Values(CmdValue._Prescaler, -1)
         Return prescaler
     End Function
 
@@ -660,7 +660,7 @@ Invalid:
         Else : sendCommand("POLAR F_E")
         End If
         CommTimeOut(5)
-        trigPolarity = Read745Values(13, -1)
+        trigPolarity = Read745Values(CmdValue._PLTY, -1)
         ' Any reply other than R_E shows as "FALLING", including "" after a read fault.
         If trigPolarity = "R_E" Then
             Return "RISING"
@@ -679,7 +679,7 @@ Invalid:
             sendCommand("GCHAN T" & channel & ",OFF")
         End If
         CommTimeOut(5)
-        ChanGate(channel) = Read745Values(16, channel)
+        ChanGate(channel) = Read745Values(CmdValue._INHBT, channel)
         Return ChanGate(channel)
     End Function
 #End Region

@@ -16,12 +16,12 @@ Partial Public Class mainForm
         ' Status is read on every 16th tick, because elapseTime is reset to 0 once it passes 15.
         If elapseTime > 15 Then
             elapseTime = 0
-            ' Items 19 to 22 are read in order so that updateLightStatus sees all four values
+            ' The four status items are read in order so that updateLightStatus sees all four values
             ' together.
-            clockSource = Read745Values(19, -1)
-            trigStatus = Read745Values(20, -1)
-            pllStatus = Read745Values(21, -1)
-            oscStatus = Read745Values(22, -1)
+            clockSource = Read745Values(CmdValue._ClockSource, -1)
+            trigStatus = Read745Values(CmdValue._TrigStatus, -1)
+            pllStatus = Read745Values(CmdValue._PLL, -1)
+            oscStatus = Read745Values(CmdValue._OSC, -1)
             updateLightStatus()
         End If
     End Sub

@@ -406,10 +406,10 @@ Partial Public Class mainForm
 
             ' The clock setting, source, PLL and oscillator state are read back from the instrument
             ' instead of being assumed from the selection.
-            extRefClock = Read745Values(14, -1)
-            clockSource = Read745Values(19, -1)
-            pllStatus = Read745Values(21, -1)
-            oscStatus = Read745Values(22, -1)
+            extRefClock = Read745Values(CmdValue._ExtRefFreq, -1)
+            clockSource = Read745Values(CmdValue._ClockSource, -1)
+            pllStatus = Read745Values(CmdValue._PLL, -1)
+            oscStatus = Read745Values(CmdValue._OSC, -1)
             updateLightStatus()
 
         End If
@@ -444,7 +444,7 @@ Partial Public Class mainForm
                 CommTimeOut(2)
                 ' The stored trigger is read back from the instrument rather than set to "OFF", so
                 ' a refused command still shows the real state.
-                DUTTrig(b) = Read745Values(2, b)
+                DUTTrig(b) = Read745Values(CmdValue._Trig, b)
 
             End If
 
