@@ -77,10 +77,10 @@ Partial Public Class mainForm
             ' A device text containing "0xFF" marks an 8-channel unit. Anything else is treated as
             ' 4 channels, and this count bounds the per-channel poll loop.
             DUTChanCount = 8
-            Call toggleT4toT8(True)
+            Call toggleT5toT8(True)
         Else
             DUTChanCount = 4
-            Call toggleT4toT8(False)
+            Call toggleT5toT8(False)
         End If
 
         Me.Text = ("Model 745 sn:" & DUTSerial)
@@ -320,7 +320,7 @@ Partial Public Class mainForm
     ''' This only redraws from values stored by the last poll. It does not query the instrument
     ''' again.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshDisplay.Click
+    Private Sub refreshDisplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshDisplay.Click
         'manually refreshes the status indicators. 
         Call updateLightStatus()
     End Sub

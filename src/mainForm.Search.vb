@@ -26,7 +26,7 @@ Partial Public Class mainForm
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ProgressBar1.Minimum = 0
 
         ProgressBar1.Maximum = 100
@@ -259,7 +259,7 @@ Partial Public Class mainForm
     ''' <summary>
     ''' Only the controls for channels 5 through 8 change; channels 1 to 4 keep their state.
     ''' </summary>
-    Sub toggleT4toT8(ByVal status As Boolean)
+    Sub toggleT5toT8(ByVal status As Boolean)
         T5.Enabled = status
         T6.Enabled = status
         T7.Enabled = status

@@ -105,7 +105,7 @@ Partial Public Class mainForm
 
     'End combo changes section
 
-    Private Sub polarityBox_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles polarityBox.SelectedIndexChanged
+    Private Sub polarityBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles polarityBox.SelectedIndexChanged
 
         'If the sw isn't loaded yet don't execute the event
 
