@@ -1,5 +1,3 @@
-Imports System.Net.Sockets
-Imports System.IO.Ports
 Partial Public Class mainForm
     Inherits System.Windows.Forms.Form
 

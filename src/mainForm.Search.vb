@@ -1,7 +1,3 @@
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Threading.Thread
-
-
 Imports MSWinsockLib.ProtocolConstants
 
 Partial Public Class mainForm
@@ -119,12 +115,12 @@ Partial Public Class mainForm
 
         connectBttn.Enabled = False 'disable connection button so unit can't connect to the DUT during search
 
-        ' Clear the list before the USB and network searches so results from an earlier search are
-        ' not kept.
-        searchActive = True
-
         ' Must be set before any network reply arrives, or DataArrival treats device IDs as
         ' command responses.
+        searchActive = True
+
+        ' Clear the list before the USB and network searches so results from an earlier search are
+        ' not kept.
         deviceList.Items.Clear()
 
         deviceSearchUSB() 'check COM Ports for connected devices
