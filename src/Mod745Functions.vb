@@ -249,7 +249,7 @@ Module Mod745Functions
     ''' </summary>
     Public Function Read745Values(ByVal cmdIndex As Integer, ByVal Channel As Integer) As String
         Dim ReadValue As String
-        Dim TempDUTData As String = ""
+        Dim DUTQuery As String = ""
         Dim DUTData As String = ""
         Dim ReturnValue As String = ""
         Dim counter As Byte
@@ -257,55 +257,55 @@ Module Mod745Functions
         'Select case command index and assign the proper command to return the desired value from the 745
         Select Case cmdIndex
             Case CmdValue._Risetime
-                TempDUTData = "ABSDELAY? T"
+                DUTQuery = "ABSDELAY? T"
             Case CmdValue._Trig
-                TempDUTData = "TRIG? T"
+                DUTQuery = "TRIG? T"
             Case CmdValue._A
-                TempDUTData = "AMPL? T"
+                DUTQuery = "AMPL? T"
             Case CmdValue._W
-                TempDUTData = "WIDTH? T"
+                DUTQuery = "WIDTH? T"
             Case CmdValue._frequency
-                TempDUTData = "FREQ? F"
+                DUTQuery = "FREQ? F"
             Case CmdValue._Delay
-                TempDUTData = "DELAY? T"
+                DUTQuery = "DELAY? T"
             Case CmdValue._period
-                TempDUTData = "PERIOD? P"
+                DUTQuery = "PERIOD? P"
             Case CmdValue._gate
-                TempDUTData = "GGLOBAL?"
+                DUTQuery = "GGLOBAL?"
             Case CmdValue._Prescaler
-                TempDUTData = "TPRESC?"
+                DUTQuery = "TPRESC?"
             Case CmdValue._burstPeriod
-                TempDUTData = "PERIOD? PB"
+                DUTQuery = "PERIOD? PB"
             Case CmdValue._break
-                TempDUTData = "BPULSE?"
+                DUTQuery = "BPULSE?"
             Case CmdValue._THRsh
-                TempDUTData = "STRIG?"
+                DUTQuery = "STRIG?"
             Case CmdValue._PLTY
-                TempDUTData = "POLAR?"
+                DUTQuery = "POLAR?"
             Case CmdValue._ExtRefFreq
-                TempDUTData = "CLKEXT?"
+                DUTQuery = "CLKEXT?"
             Case 15
-                TempDUTData = "DELAY? T"
+                DUTQuery = "DELAY? T"
             Case CmdValue._INHBT
-                TempDUTData = "GCHAN? T"
+                DUTQuery = "GCHAN? T"
             Case CmdValue._RefClock
-                TempDUTData = "__CKF_?"
+                DUTQuery = "__CKF_?"
             Case CmdValue._bt
-                TempDUTData = "BTRIG?"
+                DUTQuery = "BTRIG?"
             Case CmdValue._ClockSource
-                TempDUTData = "STAT? CLK"
+                DUTQuery = "STAT? CLK"
             Case CmdValue._TrigStatus
-                TempDUTData = "STAT? TRIG"
+                DUTQuery = "STAT? TRIG"
             Case CmdValue._PLL
-                TempDUTData = "STAT? PLL"
+                DUTQuery = "STAT? PLL"
             Case CmdValue._OSC
-                TempDUTData = "STAT? OSC"
+                DUTQuery = "STAT? OSC"
             Case CmdValue._Cip
-                TempDUTData = "IP?"
+                DUTQuery = "IP?"
             Case CmdValue._cNM
-                TempDUTData = "NM?"
+                DUTQuery = "NM?"
             Case CmdValue._cGW
-                TempDUTData = "GW?"
+                DUTQuery = "GW?"
         End Select
 
         ' Resends the query until it validates, up to 11 attempts. A value is kept only when it
@@ -314,9 +314,9 @@ Module Mod745Functions
             counter += 1
             DUTRcvdData = ""
             If Channel < 0 Then
-                sendCommand(TempDUTData)
+                sendCommand(DUTQuery)
             Else
-                sendCommand(TempDUTData & Channel)
+                sendCommand(DUTQuery & Channel)
             End If
 
             ' DUTRcvdData is emptied before each send, so a reply that hasn't come within the wait
@@ -324,7 +324,7 @@ Module Mod745Functions
             If swLoaded = True Then CommTimeOut(1)                                          'Wait 1 seconds to give time for the GCI to take effect
 
             DUTData = UCase(Trim(DUTRcvdData))                                              'Update DUTData variable from the GCI
-            ReadValue = Valid745Response(TempDUTData, DUTData)                              'Run function to validate returned values
+            ReadValue = Valid745Response(DUTQuery, DUTData)                                 'Run function to validate returned values
             ' Index 15 sends the same query as _Delay. It overrides validation with the first two
             ' characters after the first comma.
             If cmdIndex = 15 Then ReadValue = Mid(ExtractValues(DUTData, True), 1, 2)
@@ -490,20 +490,17 @@ Invalid:
     ''' </summary>
     Public Function ExtractValues(ByVal DataIn As String, ByVal Commaflag As Boolean) As String
 
-        Dim DataArray As String
-        Dim tmpStr As String
-        Dim cnt As Integer
+        Dim separator As String
+        Dim separatorPos As Integer
 
         If Commaflag = True Then                                                'If comma flag is true then...
-            tmpStr = ","                                                        'Use a comma as the separator
+            separator = ","                                                     'Use a comma as the separator
         Else
-            tmpStr = " "
+            separator = " "
         End If
 
-        cnt = InStr(DataIn, tmpStr)                                             'Find the character position of the first separator
-        DataArray = Trim(Mid(DataIn, cnt + 1, Len(DataIn) - cnt))               'Return the values after the separator and trim the string
-
-        Return DataArray
+        separatorPos = InStr(DataIn, separator)                                 'Find the character position of the first separator
+        Return Trim(Mid(DataIn, separatorPos + 1, Len(DataIn) - separatorPos))  'Return the values after the separator and trim the string
     End Function
 
     Public Function IsValidIPAddress(ByVal strIPAddress As String) As Boolean
